@@ -72,12 +72,9 @@ Public Class Form1
                 DelayTime = 7
             Case 2
                 DelayTime = 3
-            Case 3
-            Case 4
+            Case 3, 4
                 DelayTime = 1
-            Case 5
-            Case 6
-            Case 7
+            Case 5, 6, 7
                 DelayTime = 0
         End Select
     End Sub
