@@ -176,17 +176,16 @@ Public Class Form1
         Dim OutDataArray(8) As Byte
         Dim OutDataLen As UInt16
 
-        ' All six boxes are parsed as hex, e.g. "1000" gives 4096. An empty box makes the
-        ' conversion throw.
+        ' The boxes in use are parsed as hex, e.g. "1000" gives 4096. An empty box in use makes
+        ' the conversion throw.
         idx16 = Convert.ToUInt16(Text_Index.Text, 16)
         err32 = Convert.ToByte(Text_SubIndex.Text, 16)
-        ' Length index 0..3 gives 1..4 bytes. All four data boxes are parsed whatever the length,
-        ' so each must hold valid hex.
+        ' Length index 0..3 gives 1..4 bytes. Only the data boxes within the length are parsed.
         SDOLen = Combo_Len.SelectedIndex + 1
         DataArray(0) = Convert.ToByte(Text_D0.Text, 16)
-        DataArray(1) = Convert.ToByte(Text_D1.Text, 16)
-        DataArray(2) = Convert.ToByte(Text_D2.Text, 16)
-        DataArray(3) = Convert.ToByte(Text_D3.Text, 16)
+        If SDOLen > 1 Then DataArray(1) = Convert.ToByte(Text_D1.Text, 16)
+        If SDOLen > 2 Then DataArray(2) = Convert.ToByte(Text_D2.Text, 16)
+        If SDOLen > 3 Then DataArray(3) = Convert.ToByte(Text_D3.Text, 16)
         ret = I87123_SDOWriteData(SLOT, NODE, idx16, err32, SDOLen, DataArray, OutDataLen, OutDataArray, BlockMode)
         ' Return code 25 is not treated as an error: the reply is still listed, marked as an
         ' abort, and every other non-zero code only shows a message box.

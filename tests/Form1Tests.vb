@@ -121,6 +121,10 @@ Public Class Form1Tests
         Assert.False(Click(form.Btn_WriteSDO))
         form.Text_Index.Text = "1000"
         form.Combo_Len.SelectedIndex = 0
+        ' A one-byte write may leave the unused data boxes empty.
+        form.Text_D1.Text = ""
+        form.Text_D2.Text = ""
+        form.Text_D3.Text = ""
         Assert.False(Click(form.Btn_WriteSDO))
         Assert.Equal({"1017-00: 60 17 10 00 00 00 00 00 : Write OK", "1000-00: 80 00 10 00 02 00 01 06 : Write Abort"},
                      form.List_SDOData.Items.Cast(Of String)())
