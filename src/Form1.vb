@@ -170,7 +170,7 @@ Public Class Form1
         Dim idx As UInt16
         Dim text As String
         Dim idx16 As UInt16
-        Dim err32 As Byte
+        Dim subIdx As Byte
         Dim SDOLen As Byte
         Dim DataArray(4) As Byte
         Dim OutDataArray(8) As Byte
@@ -179,21 +179,21 @@ Public Class Form1
         ' The boxes in use are parsed as hex, e.g. "1000" gives 4096. An empty box in use makes
         ' the conversion throw.
         idx16 = Convert.ToUInt16(Text_Index.Text, 16)
-        err32 = Convert.ToByte(Text_SubIndex.Text, 16)
+        subIdx = Convert.ToByte(Text_SubIndex.Text, 16)
         ' Length index 0..3 gives 1..4 bytes. Only the data boxes within the length are parsed.
         SDOLen = Combo_Len.SelectedIndex + 1
         DataArray(0) = Convert.ToByte(Text_D0.Text, 16)
         If SDOLen > 1 Then DataArray(1) = Convert.ToByte(Text_D1.Text, 16)
         If SDOLen > 2 Then DataArray(2) = Convert.ToByte(Text_D2.Text, 16)
         If SDOLen > 3 Then DataArray(3) = Convert.ToByte(Text_D3.Text, 16)
-        ret = I87123_SDOWriteData(SLOT, NODE, idx16, err32, SDOLen, DataArray, OutDataLen, OutDataArray, BlockMode)
+        ret = I87123_SDOWriteData(SLOT, NODE, idx16, subIdx, SDOLen, DataArray, OutDataLen, OutDataArray, BlockMode)
         ' Return code 25 is not treated as an error: the reply is still listed, marked as an
         ' abort, and every other non-zero code only shows a message box.
         If ((ret <> 0) And ret <> 25) Then
             errstr = "SDO Write Error, = " + ret.ToString("D")
             MessageBox.Show(errstr)
         Else
-            text = idx16.ToString("X4") + "-" + err32.ToString("X2") + ": "
+            text = idx16.ToString("X4") + "-" + subIdx.ToString("X2") + ": "
             If (OutDataLen <> 0) Then
                 For idx = 0 To OutDataLen - 1
                     text = text + OutDataArray(idx).ToString("X2") + " "
